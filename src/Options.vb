@@ -178,4 +178,15 @@ Public Class Options
 
     End Sub
 
+    ''' <summary>
+    ''' Mono ignores Close on a disabled form, and the Password buttons disable this form before
+    ''' they close it, so it is enabled again first.
+    ''' </summary>
+    Public Shadows Sub Close()
+
+        Me.Enabled = True
+        MyBase.Close()
+
+    End Sub
+
 End Class
