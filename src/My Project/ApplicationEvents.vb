@@ -12,6 +12,7 @@ Namespace My
                 ' A password was enabled but none was chosen: it is chosen first, and without one
                 ' the diary does not open.
                 ChangePassword.ShowDialog()
+                ChangePassword.Dispose()
                 e.Cancel = Functions.Crypt(My.Settings.PasswordEnabled) <> "True"
 
             ElseIf Functions.Crypt(My.Settings.PasswordEnabled) = "True" Then
