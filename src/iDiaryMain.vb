@@ -72,11 +72,18 @@ Public Class iDiaryMain
 
         For Index As Integer = 0 To My.Settings.Entries.Count - 1
 
-            If My.Settings.Entries(Index).StartsWith(Format(DateTimePicker1.Value, "yyyy-MM-dd") & vbTab) Then Return Index
+            If My.Settings.Entries(Index).StartsWith(PickedDay() & vbTab) Then Return Index
 
         Next
 
         Return -1
+
+    End Function
+
+    'The picked day as an entry starts with it
+    Private Function PickedDay() As String
+
+        Return Format(DateTimePicker1.Value, "yyyy-MM-dd")
 
     End Function
 
@@ -111,7 +118,7 @@ Public Class iDiaryMain
 
         End If
 
-        My.Settings.Entries.Add(Format(DateTimePicker1.Value, "yyyy-MM-dd") & vbTab & Author.Text & vbTab & Entry.Text)
+        My.Settings.Entries.Add(PickedDay() & vbTab & Author.Text & vbTab & Entry.Text)
         My.Settings.Save()
 
     End Sub
