@@ -17,23 +17,19 @@ Public Class Options
 
         Me.Icon = My.Resources.Time_Machine
 
-        'The next variable is declared for encryption purposes. Declared here, because it is required on 3 occasions
-
-        Dim Salt As String = My.Settings.PasswordEnabled
         ' PasswordEnabled is stored encrypted, so it is run through Crypt before comparing. If the
         ' result is neither "True" nor "False", none of the three password buttons is shown,
         ' because all of them start hidden.
-        Salt = Functions.Crypt(Salt)
+        Dim PasswordEnabled As String = Functions.Crypt(My.Settings.PasswordEnabled)
 
         'Check if disable and change options should be shown, or if only the enable option should be shown
-        'Decrypt the salt to find out what option should be shown
 
-        If Salt = "True" Then
+        If PasswordEnabled = "True" Then
 
             Disable.Visible = True
             Change.Visible = True
 
-        ElseIf Salt = "False" Then
+        ElseIf PasswordEnabled = "False" Then
 
             Enable.Visible = True
 
@@ -85,9 +81,7 @@ Public Class Options
 
     Private Sub Disable_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Disable.Click
 
-        Dim Salt As String = "False"
-        Salt = Functions.Crypt(Salt)
-        My.Settings.PasswordEnabled = Salt
+        My.Settings.PasswordEnabled = Functions.Crypt("False")
         ' The stored password is cleared along with the flag.
         My.Settings.Pass = ""
         My.Settings.Save()
@@ -97,8 +91,6 @@ Public Class Options
         Change.Visible = False
 
         MessageBox.Show("Password disabled.", "Disabled", MessageBoxButtons.OK, MessageBoxIcon.Information)
-
-        Exit Sub
 
     End Sub
 
