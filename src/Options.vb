@@ -102,11 +102,9 @@ Public Class Options
 
     Private Sub SetName_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetName.Click
 
-        Dim NewName As String = TextBox1.Text
         ' The name is saved encrypted. Delete_Click stores an empty string, and Options_Load
         ' disables Delete when it finds one.
-        NewName = Functions.Crypt(NewName)
-        My.Settings.StoredName = NewName
+        My.Settings.StoredName = Functions.Crypt(TextBox1.Text)
         My.Settings.Save()
 
         TextBox1.Text = ""
