@@ -142,12 +142,10 @@ Public Class Options
 
     End Sub
 
-    Private Sub Button1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
 
         ' No is the default button, so pressing Enter does not wipe the data.
-        DialogResult = MessageBox.Show("Are you absolutely sure that you want to delete the data?", "Confirmation", MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2)
-
-        If DialogResult = DialogResult.Yes Then
+        If MessageBox.Show("Are you absolutely sure that you want to delete the data?", "Confirmation", MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2) = DialogResult.Yes Then
 
             Functions.DateTimePickerEnabled2 = False
 
